@@ -174,7 +174,7 @@ Partial Class Dialog1
         Me.MinimizeBox = False
         Me.Name = "Dialog1"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Настройки Cones"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -11,14 +11,14 @@ Public Class Dialog1
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        ' Each field is stored before the next is checked, so a rejected later field leaves the
-        ' earlier ones changed and Draw is not called.
-        Form1.marge = Form1.Value(tbMarge, "v >= 0", 0)
-        If Form1.marge < 0 Then Exit Sub
-        Form1.sp1 = Form1.Value(tbSp1, "v >= 0", 0)
-        If Form1.sp1 < 0 Then Exit Sub
-        Form1.sp2 = Form1.Value(tbSp2, "v >= 0", 0)
-        If Form1.sp2 < 0 Then Exit Sub
+        ' The three fields are stored only once all three pass.
+        Dim marge = Form1.Value(tbMarge, "v >= 0", 0)
+        If marge < 0 Then Exit Sub
+        Dim sp1 = Form1.Value(tbSp1, "v >= 0", 0)
+        If sp1 < 0 Then Exit Sub
+        Dim sp2 = Form1.Value(tbSp2, "v >= 0", 0)
+        If sp2 < 0 Then Exit Sub
+        Form1.marge = marge : Form1.sp1 = sp1 : Form1.sp2 = sp2
         Form1.Draw()
         Me.Close()
     End Sub
