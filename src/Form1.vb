@@ -1,16 +1,16 @@
 Public Class Form1
 
-    ' Положение окна; Dialog1 открывается со смещением от него.
+    ' The window's position; Dialog1 opens at an offset from it.
     Public formX, formY As Integer
-    ' Поля листа, промежутки между экземплярами выкройки, отступы оснований от боковой поверхности, мм.
+    ' Sheet margins, gaps between copies of the pattern, offsets of the bases from the lateral surface, mm.
     Public marge As Single = 5, sp1 As Single = 3, sp2 As Single = 3
 
-    ' Лист A4, мм.
+    ' A4 sheet, mm.
     Const sheetW As Single = 210, sheetH As Single = 297
 
-    ' Выкройка: вершина развёртки в начале координат, ось симметрии вниз. rOut, rIn - радиусы дуг,
-    ' angle - угол сектора в градусах, yd - центр меньшего основания на оси; copyTop, copyW, copyH - габарит.
-    ' nx, ny - сколько экземпляров помещается на листе по ширине и по высоте.
+    ' One copy, with the apex of the development at the origin and its axis pointing down: rOut, rIn are
+    ' the radii of the arcs, angle the sector's angle in degrees, yd the centre of the smaller base on the
+    ' axis; copyTop, copyW, copyH its bounds. nx, ny: how many copies fit across and down the sheet.
     Friend bigD, smallD, rOut, rIn, angle, yd, copyTop, copyW, copyH As Single
     Friend nx, ny As Integer
 
@@ -19,8 +19,8 @@ Public Class Form1
         formY = Me.Top
     End Sub
 
-    ' Число из поля tb (пустое поле означает num), проверенное условием cond, записанным через v.
-    ' Если число не подходит, выводится сообщение, фокус возвращается в поле, а результат отрицателен.
+    ' The number in tb (an empty field stands for num), checked against cond, written in v.
+    ' A rejected number gets a message and the focus goes back to the field; the result is then negative.
     Public Function Value(ByVal tb As TextBox, ByVal cond As String, ByVal num As Double) As Double
         Dim v As Double = num
         Dim s As String = tb.Text.Trim().Replace(",", ".")
@@ -31,8 +31,8 @@ Public Class Form1
         Return -1
     End Function
 
-    ' Читает D, d и H, строит развёртку и считает, сколько экземпляров помещается на листе.
-    ' False (с сообщением), если поле не прошло проверку или не помещается ни один экземпляр.
+    ' Reads D, d and H, develops the lateral surface and counts the copies that fit on the sheet.
+    ' False, after a message, when a field is rejected or not even one copy fits.
     Friend Function Arrange() As Boolean
         bigD = Value(tbD1, "v > 0", 0)
         If bigD < 0 Then Return False
@@ -43,7 +43,7 @@ Public Class Form1
         rOut = Math.Sqrt(h ^ 2 + ((bigD - smallD) / 2) ^ 2) * bigD / (bigD - smallD)
         rIn = rOut * smallD / bigD
         angle = 180 * bigD / rOut
-        ' Большее основание - под внешней дугой, меньшее - внутри внутренней дуги, а где там не помещается, под большим.
+        ' The larger base goes below the outer arc, the smaller inside the inner arc, or where it does not fit there, below the larger.
         yd = rIn - sp2 - smallD / 2
         If smallD = 0 Then
             yd = 0
@@ -61,28 +61,29 @@ Public Class Form1
         Return False
     End Function
 
-    ' Рисует лист в миллиметрах: экземпляры выкройки, каждый - боковая поверхность и основания.
+    ' Draws the sheet in millimetres: the copies, each the lateral surface and its bases.
     Friend Sub DrawSheet(ByVal g As Graphics)
-        Dim p As New Pen(Color.Black, 0.3!)
         Dim a0 As Single = 90 - angle / 2
-        For i As Integer = 0 To nx - 1
-            For j As Integer = 0 To ny - 1
-                Dim state = g.Save()
-                g.TranslateTransform(marge + i * (copyW + sp1) + copyW / 2, marge + j * (copyH + sp1) - copyTop)
-                g.DrawArc(p, -rOut, -rOut, 2 * rOut, 2 * rOut, a0, angle)
-                If rIn > 0 Then g.DrawArc(p, -rIn, -rIn, 2 * rIn, 2 * rIn, a0, angle)
-                For Each a As Double In {a0, a0 + angle}
-                    Dim u As New PointF(Math.Cos(a / 180 * Math.PI), Math.Sin(a / 180 * Math.PI))
-                    g.DrawLine(p, rIn * u.X, rIn * u.Y, rOut * u.X, rOut * u.Y)
+        Using p As New Pen(Color.Black, 0.3!)
+            For i As Integer = 0 To nx - 1
+                For j As Integer = 0 To ny - 1
+                    Dim state = g.Save()
+                    g.TranslateTransform(marge + i * (copyW + sp1) + copyW / 2, marge + j * (copyH + sp1) - copyTop)
+                    g.DrawArc(p, -rOut, -rOut, 2 * rOut, 2 * rOut, a0, angle)
+                    If rIn > 0 Then g.DrawArc(p, -rIn, -rIn, 2 * rIn, 2 * rIn, a0, angle)
+                    For Each a As Double In {a0, a0 + angle}
+                        Dim u As New PointF(Math.Cos(a / 180 * Math.PI), Math.Sin(a / 180 * Math.PI))
+                        g.DrawLine(p, rIn * u.X, rIn * u.Y, rOut * u.X, rOut * u.Y)
+                    Next
+                    g.DrawEllipse(p, -bigD / 2, rOut + sp2, bigD, bigD)
+                    If smallD > 0 Then g.DrawEllipse(p, -smallD / 2, yd - smallD / 2, smallD, smallD)
+                    g.Restore(state)
                 Next
-                g.DrawEllipse(p, -bigD / 2, rOut + sp2, bigD, bigD)
-                If smallD > 0 Then g.DrawEllipse(p, -smallD / 2, yd - smallD / 2, smallD, smallD)
-                g.Restore(state)
             Next
-        Next
+        End Using
     End Sub
 
-    ' Лист целиком как рисунок с разрешением dpi точек на дюйм.
+    ' The whole sheet as a picture of dpi dots an inch.
     Friend Function Sheet(ByVal dpi As Single) As Bitmap
         Dim bmp As New Bitmap(CInt(sheetW / 25.4 * dpi), CInt(sheetH / 25.4 * dpi))
         bmp.SetResolution(dpi, dpi)
@@ -94,6 +95,7 @@ Public Class Form1
         Return bmp
     End Function
 
+    ' Shows the sheet made from the fields; a rejected field or a pattern that does not fit leaves it empty.
     Public Sub Draw()
         PictureBox1.Image = Nothing
         If Arrange() Then PictureBox1.Image = Sheet(100)

@@ -53,6 +53,19 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub HelpShowsItsText()
+        Assert.Equal(1, Messages(AddressOf MyProject.Forms.Form1.tsbHelp.PerformClick))
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheMainWindow()
+        Dim f = MyProject.Forms.Form1
+        f.Show()
+        f.tsbExit.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ValueReadsCommaEmptyAndRejects()
         Dim f = MyProject.Forms.Form1
         Dim tb As New TextBox With {.Text = " 2,5 "}
@@ -134,6 +147,7 @@ Public Class FormTests
             page.SetResolution(300, 300) ' saved at 300 dpi; Mono writes no resolution into a PNG
             AssertSheet(page)
         End Using
+        IO.File.Delete(file)
     End Sub
 
     ' Hands the document a 100 dpi picture of an A4 page in place of the printer's page.
